@@ -107,7 +107,7 @@ Public Class TimerSRTests
     <InlineData(DialogResult.No, "/s 300")>
     Public Sub Cancel_RemovesThePendingOneOnlyWhenAnsweredYes(answered As DialogResult, expected As String)
         Schedule("5", "关机")
-        Pending("/s 300")
+        Assert.Equal("/s 300", Pending("/s 300"))
         Assert.Equal("取消任务", Answer(answered, Click("Button2")))
         Assert.Equal(expected, Pending(expected))
     End Sub
