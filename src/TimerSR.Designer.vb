@@ -22,8 +22,8 @@ Partial Class TimerSR
     '不要使用代码编辑器修改它。
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.c = New System.Windows.Forms.ComboBox()
-        Me.t = New System.Windows.Forms.TextBox()
+        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Button1 = New System.Windows.Forms.Button()
@@ -31,24 +31,24 @@ Partial Class TimerSR
         Me.Button3 = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
-        'c
+        'ComboBox1
         '
-        Me.c.FormattingEnabled = True
-        Me.c.ImeMode = System.Windows.Forms.ImeMode.Disable
-        Me.c.Items.AddRange(New Object() {"关机", "重启"})
-        Me.c.Location = New System.Drawing.Point(45, 122)
-        Me.c.Name = "c"
-        Me.c.Size = New System.Drawing.Size(120, 20)
-        Me.c.TabIndex = 0
-        Me.c.Text = "  <请选择一项>"
+        Me.ComboBox1.FormattingEnabled = True
+        Me.ComboBox1.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.ComboBox1.Items.AddRange(New Object() {"关机", "重启"})
+        Me.ComboBox1.Location = New System.Drawing.Point(45, 122)
+        Me.ComboBox1.Name = "ComboBox1"
+        Me.ComboBox1.Size = New System.Drawing.Size(120, 20)
+        Me.ComboBox1.TabIndex = 0
+        Me.ComboBox1.Text = "  <请选择一项>"
         '
-        't
+        'TextBox1
         '
-        Me.t.ImeMode = System.Windows.Forms.ImeMode.Disable
-        Me.t.Location = New System.Drawing.Point(56, 95)
-        Me.t.Name = "t"
-        Me.t.Size = New System.Drawing.Size(74, 21)
-        Me.t.TabIndex = 1
+        Me.TextBox1.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.TextBox1.Location = New System.Drawing.Point(56, 95)
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.Size = New System.Drawing.Size(74, 21)
+        Me.TextBox1.TabIndex = 1
         '
         'Label1
         '
@@ -115,8 +115,8 @@ Partial Class TimerSR
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.t)
-        Me.Controls.Add(Me.c)
+        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.ComboBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "TimerSR"
         Me.ShowIcon = False
@@ -127,8 +127,8 @@ Partial Class TimerSR
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents c As System.Windows.Forms.ComboBox
-    Friend WithEvents t As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Button1 As System.Windows.Forms.Button

@@ -52,8 +52,8 @@ Public Class TimerSRTests
 
     ''' <summary>Fills in the minutes and the action, then clicks 开始计时！; returns the caption of the box it showed, if any.</summary>
     Private Function Schedule(minutes As String, action As String) As String
-        form.Controls("t").Text = minutes
-        form.Controls("c").Text = action
+        form.Controls("TextBox1").Text = minutes
+        form.Controls("ComboBox1").Text = action
         Return Answer(DialogResult.OK, Click("Button1"))
     End Function
 
@@ -77,7 +77,7 @@ Public Class TimerSRTests
     <Fact>
     Public Sub MinutesBoxClick_ShowsTheHint()
         Dim onClick = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Assert.Equal("提示", Answer(DialogResult.OK, Sub() onClick.Invoke(form.Controls("t"), {EventArgs.Empty})))
+        Assert.Equal("提示", Answer(DialogResult.OK, Sub() onClick.Invoke(form.Controls("TextBox1"), {EventArgs.Empty})))
     End Sub
 
     <Fact>
